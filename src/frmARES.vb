@@ -441,7 +441,7 @@ Public Class frmARES
             Dim ldDt As Date
             Dim lsKod As String = ""
             Dim lsText As String = ""
-            If Not VatVerify(p_In.ToUpper, ldDt, lsKod, lsText) Then
+            If Not VatVerify(lDic.ToUpper, ldDt, lsKod, lsText) Then
                 Return lsKod
             Else
                 Return "Ok"

@@ -437,6 +437,22 @@ Namespace ARES
         End Property
     End Class
     
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.0.30319.34234"),  _
+     System.SerializableAttribute(),  _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://adis.mfcr.cz/rozhraniCRPDPH/")>  _
+    Public Enum NespolehlivyPlatceType
+        
+        ANO
+        
+        NE
+        
+        NENALEZEN
+    End Enum
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.34209")>  _
+    Public Delegate Sub getStatusNespolehlivyPlatceCompletedEventHandler(ByVal sender As Object, ByVal e As getStatusNespolehlivyPlatceCompletedEventArgs)
+    
 End Namespace
 
 Namespace AresBasic
@@ -879,5 +895,54 @@ Namespace AresBasic
             End Set
         End Property
     End Class
+    
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.7.3056.0")>  _
+    Public Delegate Sub GetXmlFileCompletedEventHandler(ByVal sender As Object, ByVal e As GetXmlFileCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"),  _
+     System.SerializableAttribute(),  _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://wwwinfo.mfcr.cz/ares/xml_doc/schemas/ares/ares_request_orrg/v_1.0.0")>  _
+    Public Enum ares_dotaz_typ
+        
+        Basic
+    End Enum
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"),  _
+     System.SerializableAttribute(),  _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://wwwinfo.mfcr.cz/ares/xml_doc/schemas/ares/ares_request_orrg/v_1.0.0")>  _
+    Public Enum vystup_format
+        
+        XML
+    End Enum
+    
+    ''' <summary>
+    ''' Names the element written for each entry of dotaz.Items; the members are those element names.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"),  _
+     System.SerializableAttribute(),  _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://wwwinfo.mfcr.cz/ares/xml_doc/schemas/ares/ares_request_orrg/v_1.0.0", IncludeInSchema:=false)>  _
+    Public Enum ItemsChoiceType
+        
+        Aktivni
+        
+        Datum_platnosti
+        
+        ICO
+        
+        ID_vety
+        
+        Klic_ARES
+    End Enum
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"),  _
+     System.SerializableAttribute(),  _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://wwwinfo.mfcr.cz/ares/xml_doc/schemas/ares/ares_datatypes/v_1.0.3")>  _
+    Public Enum ano_ne
+        
+        ano
+        
+        ne
+    End Enum
     
 End Namespace

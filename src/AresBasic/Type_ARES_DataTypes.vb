@@ -1719,4 +1719,38 @@ Public Class adresa_dorucovaci
     End Property
 End Class
 
+
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"),  _
+ System.SerializableAttribute(),  _
+ System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://wwwinfo.mfcr.cz/ares/xml_doc/schemas/ares/ares_datatypes/v_1.0.3")>  _
+Public Enum zdroj_type
+    
+    [OR]
+    
+    RES
+    
+    RZP
+    
+    DPH
+End Enum
+
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"),  _
+ System.SerializableAttribute(),  _
+ System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://wwwinfo.mfcr.cz/ares/xml_doc/schemas/ares/ares_datatypes/v_1.0.3")>  _
+Public Enum stav_upadce_CEU
+    
+    A
+    
+    N
+End Enum
+
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"),  _
+ System.SerializableAttribute(),  _
+ System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://wwwinfo.mfcr.cz/ares/xml_doc/schemas/ares/ares_datatypes/v_1.0.3")>  _
+Public Enum stav_subjektu
+    
+    Aktivni
+    
+    Zanikly
+End Enum
 End Namespace

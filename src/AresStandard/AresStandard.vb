@@ -255,4 +255,208 @@ Namespace AresStandard
             End Set
         End Property
     End Class
+    
+    ''' <summary>
+    ''' Root of a standard answer, read from the answer namespace that GetXmlFile names.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=true, Namespace:="http://wwwinfo.mfcr.cz/ares/xml_doc/schemas/ares/ares_answer/v_1.0.1")>  _
+    Public Class Ares_odpovedi
+        
+        Private odpovedField() As odpoved
+        
+        <System.Xml.Serialization.XmlElementAttribute("Odpoved")>  _
+        Public Property Odpoved() As odpoved()
+            Get
+                Return Me.odpovedField
+            End Get
+            Set
+                Me.odpovedField = value
+            End Set
+        End Property
+    End Class
+    
+    ''' <summary>
+    ''' Pocet_zaznamu is the number of firms found, or negative when more firms match than were
+    ''' asked for.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="http://wwwinfo.mfcr.cz/ares/xml_doc/schemas/ares/ares_answer/v_1.0.1")>  _
+    Public Class odpoved
+        
+        Private pocet_zaznamuField As Integer
+        
+        Private zaznamField() As zaznam
+        
+        Public Property Pocet_zaznamu() As Integer
+            Get
+                Return Me.pocet_zaznamuField
+            End Get
+            Set
+                Me.pocet_zaznamuField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlElementAttribute("Zaznam")>  _
+        Public Property Zaznam() As zaznam()
+            Get
+                Return Me.zaznamField
+            End Get
+            Set
+                Me.zaznamField = value
+            End Set
+        End Property
+    End Class
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="http://wwwinfo.mfcr.cz/ares/xml_doc/schemas/ares/ares_answer/v_1.0.1")>  _
+    Public Class zaznam
+        
+        Private iCOField As String
+        
+        Private obchodni_firmaField As String
+        
+        Private priznaky_subjektuField As String
+        
+        Private identifikaceField As identifikace
+        
+        Public Property ICO() As String
+            Get
+                Return Me.iCOField
+            End Get
+            Set
+                Me.iCOField = value
+            End Set
+        End Property
+        
+        Public Property Obchodni_firma() As String
+            Get
+                Return Me.obchodni_firmaField
+            End Get
+            Set
+                Me.obchodni_firmaField = value
+            End Set
+        End Property
+        
+        Public Property Priznaky_subjektu() As String
+            Get
+                Return Me.priznaky_subjektuField
+            End Get
+            Set
+                Me.priznaky_subjektuField = value
+            End Set
+        End Property
+        
+        Public Property Identifikace() As identifikace
+            Get
+                Return Me.identifikaceField
+            End Get
+            Set
+                Me.identifikaceField = value
+            End Set
+        End Property
+    End Class
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"),  _
+     System.SerializableAttribute(),  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="http://wwwinfo.mfcr.cz/ares/xml_doc/schemas/ares/ares_request/v_1.0.1")>  _
+    Public Enum ares_dotaz_typ
+        
+        Standard
+    End Enum
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"),  _
+     System.SerializableAttribute(),  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="http://wwwinfo.mfcr.cz/ares/xml_doc/schemas/ares/ares_request/v_1.0.1")>  _
+    Public Enum vystup_format
+        
+        XML
+    End Enum
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"),  _
+     System.SerializableAttribute(),  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="http://wwwinfo.mfcr.cz/ares/xml_doc/schemas/ares/ares_request/v_1.0.1")>  _
+    Public Enum ares_vyber_typ
+        
+        FREE
+    End Enum
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"),  _
+     System.SerializableAttribute(),  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="http://wwwinfo.mfcr.cz/ares/xml_doc/schemas/ares/ares_request/v_1.0.1")>  _
+    Public Enum typ_registru
+        
+        [OR]
+        
+        RES
+        
+        RZP
+    End Enum
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"),  _
+     System.SerializableAttribute(),  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="http://wwwinfo.mfcr.cz/ares/xml_doc/schemas/ares/ares_datatypes/v_1.0.4")>  _
+    Public Enum zdroj_type
+        
+        [OR]
+        
+        RES
+        
+        RZP
+        
+        DPH
+    End Enum
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"),  _
+     System.SerializableAttribute(),  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="http://wwwinfo.mfcr.cz/ares/xml_doc/schemas/ares/ares_datatypes/v_1.0.4")>  _
+    Public Enum pf_osoba
+        
+        F
+        
+        P
+    End Enum
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"),  _
+     System.SerializableAttribute(),  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="http://wwwinfo.mfcr.cz/ares/xml_doc/schemas/ares/ares_datatypes/v_1.0.4")>  _
+    Public Enum tzu_osoba
+        
+        t
+        
+        z
+    End Enum
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.7.3056.0")>  _
+    Public Delegate Sub GetXmlFileCompletedEventHandler(ByVal sender As Object, ByVal e As GetXmlFileCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.7.3056.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code")>  _
+    Public Class GetXmlFileCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Private results() As Object
+        
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+            Me.results = results
+        End Sub
+        
+        Public ReadOnly Property Result() As Ares_odpovedi
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(0),Ares_odpovedi)
+            End Get
+        End Property
+    End Class
 End Namespace
