@@ -6,8 +6,8 @@
 set -e
 cd "$(dirname "$0")"
 export MONO_IOMAP=all DISPLAY=${DISPLAY:-:99}
-dotnet build -v q -nologo -clp:NoSummary src/ARES.vbproj
-dotnet build -v q -nologo -clp:NoSummary -c Release stubs/AresStub/AresStub.vbproj
+dotnet build -v q -nologo src/ARES.vbproj >/tmp/build.log || { cat /tmp/build.log; exit 1; }
+dotnet build -v q -nologo -c Release stubs/AresStub/AresStub.vbproj >/tmp/build.log || { cat /tmp/build.log; exit 1; }
 xdpyinfo >/dev/null 2>&1 || { Xvfb "$DISPLAY" -screen 0 1280x1024x24 >/dev/null 2>&1 & sleep 2; }
 if ! (exec 3<>/dev/tcp/127.0.0.1/18751) 2>/dev/null; then
   (cd stubs/AresStub/bin/Release/net48 && exec mono AresStub.exe >/tmp/AresStub.log 2>&1 </dev/null) &

@@ -601,7 +601,13 @@ Public Class frmARES
     Private Sub tmrStart_Tick(sender As Object, e As EventArgs) Handles tmrStart.Tick
         Me.tmrStart.Stop()
         Me.tmrStart.Enabled = False
-        Me.btnHledat.PerformClick()
+        ' Mono fires timer ticks outside the window procedure, so an exception here would end the
+        ' program; it is handed to the ThreadException handler, as Windows does for a tick.
+        Try
+            Me.btnHledat.PerformClick()
+        Catch ex As Exception
+            Application.OnThreadException(ex)
+        End Try
     End Sub
 
 

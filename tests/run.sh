@@ -5,7 +5,7 @@ set -e
 cd "$(dirname "$0")/.."
 export MONO_IOMAP=all DISPLAY=${DISPLAY:-:99}
 bash run.sh
-dotnet build -v q -nologo -clp:NoSummary tests/ARES.Tests/ARES.Tests.vbproj
+dotnet build -v q -nologo tests/ARES.Tests/ARES.Tests.vbproj >/tmp/build.log || { cat /tmp/build.log; exit 1; }
 # The runner goes beside the tests, so that the forms that they start find their request files in
 # Application.StartupPath, as ARES.exe does beside its own exe.
 out=tests/ARES.Tests/bin/Debug/net48
