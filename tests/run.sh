@@ -10,7 +10,7 @@ dotnet build -v q -nologo tests/ARES.Tests/ARES.Tests.vbproj >/tmp/build.log || 
 # Application.StartupPath, as ARES.exe does beside its own exe.
 out=tests/ARES.Tests/bin/Debug/net48
 pkgs=$(dotnet nuget locals global-packages -l | sed "s/^global-packages: //")
-cp "$pkgs"/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe* "$out"
+cp "$pkgs"/xunit.runner.console/2.9.3/tools/net472/* "$out"
 set +e
 (cd "$out" && mono xunit.console.exe ARES.Tests.dll -parallel none) | tee /tmp/ARES.Tests.log
 rc=${PIPESTATUS[0]}
