@@ -14,8 +14,14 @@ Imports <xmlns:D="http://wwwinfo.mfcr.cz/ares/xml_doc/schemas/ares/ares_datatype
 Module Services
 
     ' ---- rozhraniCRPDPH: document/literal wrapped; one statusPlatceDPH per dic, in request order.
+    ' A dic that is not 1 to 10 digits (after an optional CZ) gets an error status and no statusPlatceDPH.
     Function PayerStatus(request As XElement) As XElement
         Expect(request, GetXmlNamespace(crp) + "StatusNespolehlivyPlatceRequest")
+        If Children(request, "dic").Any(Function(d) Not Regex.IsMatch(d.Value.Trim(), "^(?i:CZ)?[0-9]{1,10}\z")) Then
+            Return <crp:StatusNespolehlivyPlatceResponse>
+                       <crp:status odpovedGenerovana=<%= XsDate(Date.Today) %> statusCode="2" statusText="Chybné DIČ"/>
+                   </crp:StatusNespolehlivyPlatceResponse>
+        End If
         Return <crp:StatusNespolehlivyPlatceResponse>
                    <crp:status odpovedGenerovana=<%= XsDate(Date.Today) %> statusCode="0" statusText="OK"/>
                    <%= From d In Children(request, "dic") Select Payer(d.Value.Trim()) %>
