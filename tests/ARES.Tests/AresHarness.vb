@@ -20,6 +20,11 @@ Friend Module AresHarness
         Next
     End Sub
 
+    ''' <summary>My.Settings, holding the stand-in's addresses (a test that changes one starts here).</summary>
+    Function StubSettings() As Global.ARES.My.MySettings
+        Return Global.ARES.My.MySettings.Default
+    End Function
+
     ''' <summary>
     ''' Copies ARES.exe with this config into a new folder, puts NAME.IN beside it, runs it (with
     ''' the argument, if any) and returns the lines of NAME.OUT, or Nothing when it wrote none.
