@@ -17,6 +17,7 @@ Public Class frmARES
     Private Property FirmySeznam As AresStandard.Ares_odpovedi
     Private Property AresZadosti
     Private Property FirmyDetail As AresBasic.Ares_odpovedi
+    Private Property Chyba As Exception
 
     Private Sub GlobalErrorHandling(ByVal Sender As Object, ByVal e As ThreadExceptionEventArgs)
         MessageBox.Show(e.Exception.ToString & vbCrLf & "Pokuste se později", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -180,13 +181,14 @@ Public Class frmARES
         Me.AresZadosti = lDotaz
         Me.bgwDetail.RunWorkerAsync()
         ' Pumps messages so the status strip keeps painting. An exception in DoWork is caught by
-        ' the BackgroundWorker and leaves FirmyDetail Nothing.
+        ' the BackgroundWorker, which leaves FirmyDetail Nothing and hands the exception to Chyba.
         While Me.bgwDetail.IsBusy
             Application.DoEvents()
         End While
         Me.tslRorace.Visible = False
         lPekneOdpoved = Me.FirmyDetail
         Me.tslRorace.Visible = False
+        If lPekneOdpoved Is Nothing Then Throw Me.Chyba
         ' No VBAS gives Nothing, which ParseSubject turns into an empty Result, meaning "not
         ' found".
         If lPekneOdpoved.Odpoved(0).VBAS Is Nothing Then Return Nothing
@@ -224,6 +226,7 @@ Public Class frmARES
         Me.tslRorace.Visible = False
         Me.tslPopis.Text = "Vyberte firmu ze seznamu!"
 
+        If Me.FirmySeznam Is Nothing Then Throw Me.Chyba
         Return Me.FirmySeznam.Odpoved(0)
     End Function
 
@@ -259,10 +262,10 @@ Public Class frmARES
                     If .AA.NU <> "" Then lAdresa = .AA.NU & " " & lAdresa
                     If .AA.N = .AA.NCO Then
                         lMesto = .AA.N
-                    ElseIf .AA.NCO.StartsWith(.AA.N) Then
+                    ElseIf .AA.NCO <> "" AndAlso .AA.NCO.StartsWith(.AA.N) Then
                         lMesto = .AA.NCO
                     Else
-                        lMesto = .AA.N & " " & .AA.NCO
+                        lMesto = .AA.N & IIf(.AA.NCO = "", "", " " & .AA.NCO)
                     End If
                     lSB.AppendLine(lMesto)
                     lSB.AppendLine(lAdresa)
@@ -373,6 +376,10 @@ Public Class frmARES
         'pokud je mene, jak 50, tak to v pohode udelam
         If g_AresInfo.Length < g_MaxDic Then
             llStatus = ldCac.getStatusNespolehlivyPlatce(g_AresDic, g_AresInfo)
+            ' As in ParseSubject only status code 0 is read. Otherwise, or where the answer is short,
+            ' the slots stay empty and their lines report "Chyba spojeni".
+            If llStatus.statusCode <> 0 Then g_AresInfo = Nothing
+            ReDim Preserve g_AresInfo(lActDicCounter)
         Else
             'pokud je vice, jak 50, tak po padesati
             Dim lMiniBatch(0) As String
@@ -388,6 +395,8 @@ Public Class frmARES
                 ' the remainder.
                 If lia = g_MaxDic - 1 Then
                     llStatus = ldCac.getStatusNespolehlivyPlatce(lMiniBatch, lMiniAres)
+                    If llStatus.statusCode <> 0 Then lMiniAres = Nothing
+                    ReDim Preserve lMiniAres(g_MaxDic - 1)
                     For lai = 0 To g_MaxDic - 1
                         ' The batch ending at input index i fills slots i-49 to i; with 120
                         ' numbers the batches land at 0-49 and 50-99.
@@ -398,6 +407,8 @@ Public Class frmARES
             Next
             If lia <> -1 Then
                 llStatus = ldCac.getStatusNespolehlivyPlatce(lMiniBatch, lMiniAres)
+                If llStatus.statusCode <> 0 Then lMiniAres = Nothing
+                ReDim Preserve lMiniAres(lia)
                 For lai = 0 To lia
                     ' The remainder fills the last slots: with 120 numbers lia is 19, so slots
                     ' 100-119.
@@ -452,7 +463,7 @@ Public Class frmARES
         ' Matches on the number without its CZ prefix. A CZ line with no entry in g_AresInfo
         ' reports "Chyba spojeni".
         For Each lAres In g_AresInfo
-            If lAres.dic = lDic.Substring(2) Then
+            If lAres IsNot Nothing AndAlso lAres.dic = lDic.Substring(2) Then
                 If lAres.nespolehlivyPlatce = ARES.NespolehlivyPlatceType.NENALEZEN Then
                     Return "Nenalezen"
                 ElseIf lAres.nespolehlivyPlatce = ARES.NespolehlivyPlatceType.ANO Then
@@ -530,6 +541,8 @@ Public Class frmARES
         Do
             Try
                 p_Date = ls_test.checkVat(lsStat, lsDIC, llOK, lsJmeno, lsAdresa)
+                ' A number that VIES answers as not valid is reported as the register's "Nenalezen".
+                If Not llOK Then p_Code = "Nenalezen"
                 Exit Do
             Catch ex As Exception
                 Dim lstext As String
@@ -540,7 +553,7 @@ Public Class frmARES
                 End If
                 lstext = ex.Message
                 ' The exception message is compared to the service's fault code strings; any other
-                ' message gives the generic text. p_Code is set only on failure.
+                ' message gives the generic text. p_Code is set only when the number is not Ok.
                 If lstext = "INVALID_INPUT" Then
                     p_Code = "Chybná kombimace státu a dič"
                 ElseIf lstext = "SERVICE_UNAVAILABLE" Then
@@ -619,6 +632,10 @@ Public Class frmARES
     Private Sub bgwDetail_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles bgwDetail.DoWork
         Dim lAres As New AresBasic.BasicService
         Me.FirmyDetail = lAres.GetXmlFile(CType(Me.AresZadosti, AresBasic.Ares_dotazy))
+    End Sub
+
+    Private Sub bgw_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgwSeznam.RunWorkerCompleted, bgwDetail.RunWorkerCompleted
+        Me.Chyba = e.Error
     End Sub
 
 End Class

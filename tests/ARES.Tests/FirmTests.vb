@@ -30,6 +30,8 @@ Public Class FirmTests
                       "28521", "Zbraslavice", "Zbraslavice 25", "----"}, Detail("45639175"))
         Assert.Equal({"27795047", "CZ27795047", "Pivovar Rybník s.r.o.", "70200", "Ostrava Moravská Ostrava", "Nádražní 2950/14b",
                       "70200", "Ostrava", "Nádražní 2950/14b", "Nespolehlivý", "5566778899/5500"}, Detail("27795047"))
+        Assert.Equal({"26182432", "CZ26182432", "Mlýn Dubina s.r.o.", "28002", "Kolín", "Mlýnská 412",
+                      "28002", "Kolín", "Mlýnská 412", "Ok"}, Detail("26182432"))
     End Sub
 
     Private Function Detail(p_Ico As String) As String()
@@ -113,20 +115,27 @@ Public Class FirmTests
         Assert.Equal("26140225", AnswerLines()(0))
     End Sub
 
-    ''' <summary>Job 6: a service that can't be reached gives the error box, and the window closes.</summary>
+    ''' <summary>
+    ''' Job 6: a service that can't be reached, for the detail or for the list, gives the error box with
+    ''' its own error, and the window closes.
+    ''' </summary>
     <Fact>
     Public Sub UnreachableServiceShowsTheErrorAndCloses()
-        Dim lSettings = Global.ARES.My.MySettings.Default
-        Dim lUrl = lSettings.ARES_AresBasic_BasicService
-        lSettings("ARES_AresBasic_BasicService") = "http://127.0.0.1:1/BasicService"
-        Try
-            Dim lForm = StartForm("ucetni@firma.cz", "25071351")
-            Assert.EndsWith(vbCrLf & "Pokuste se později", NextMessage())
-            PumpUntil(Function() lForm.IsDisposed)
-            Assert.Null(AnswerLines())
-        Finally
-            lSettings("ARES_AresBasic_BasicService") = lUrl
-        End Try
+        Dim lSettings = StubSettings()
+        For Each lService In {({"ARES_AresBasic_BasicService", "25071351"}), ({"ARES_AresStandard_StandardService", "Vltava"})}
+            Dim lUrl = lSettings(lService(0))
+            lSettings(lService(0)) = "http://127.0.0.1:1/Service"
+            Try
+                Dim lForm = StartForm("ucetni@firma.cz", lService(1))
+                Dim lMessage = NextMessage()
+                Assert.StartsWith("System.Net.WebException", lMessage)
+                Assert.EndsWith(vbCrLf & "Pokuste se později", lMessage)
+                PumpUntil(Function() lForm.IsDisposed)
+                Assert.Null(AnswerLines())
+            Finally
+                lSettings(lService(0)) = lUrl
+            End Try
+        Next
     End Sub
 
 End Class

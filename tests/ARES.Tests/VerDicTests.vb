@@ -24,12 +24,13 @@ Public Class VerDicTests
                    Line("CZ27795047", "5566778899", "5500"),
                    Line("CZ12345679"),
                    Line("DE123456789", "1234567890", "0100"),
+                   Line("DE999999999"),
                    Line("D-12345"),
                    Line("", "1234567890", "0100"),
                    Chr(26),
                    Line("CZ26140225")}
         Dim lExpected = {"Ok", "Ucet neplatny od " & New Date(2015, 6, 30).ToString, "Nezverejneny ucet", "Ok", "Ok",
-                         "Zadny zverejneny ucet", "Ano od " & New Date(2016, 3, 15).ToString, "Nenalezen", "Ok",
+                         "Zadny zverejneny ucet", "Ano od " & New Date(2016, 3, 15).ToString, "Nenalezen", "Ok", "Nenalezen",
                          "Chybná kombimace státu a dič", "OK neplatce", "", ""}
         Assert.Equal(lIn.Zip(lExpected, Function(l, r) l & r), RunAres("VER_DIC", lIn, Encoding.Default))
     End Sub
@@ -40,14 +41,35 @@ Public Class VerDicTests
     ''' </summary>
     <Fact>
     Public Sub BatchesOf50AndTheRemainder()
-        Dim lData = XElement.Load(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..\..\..\..\..\stubs\AresStub\data.xml".Replace("\"c, Path.DirectorySeparatorChar)))
-        Dim lFirms = lData.Descendants("firma").Where(Function(f) f.@nazev.StartsWith("STAVMONT")).Take(120).ToList()
+        Dim lFirms = Stavmont()
         Dim lIn = lFirms.Select(Function(f) Line(f.@dic)).ToArray()
-        Dim lExpected = lFirms.Select(Function(f) Line(f.@dic) &
-            If(f.@nespolehlivy IsNot Nothing, "Ano od " & CDate(f.@nespolehlivy).ToString,
-               If(f.<ucet>.Any(), "Ok", "Zadny zverejneny ucet")))
+        Assert.Equal(lFirms.Select(Function(f) Line(f.@dic) & Answer(f)), RunAres("VER_DIC", lIn, Encoding.Default))
+    End Sub
+
+    ''' <summary>
+    ''' A batch that the register answers with an error status (a number it can't take, at line 60)
+    ''' reports "Chyba spojeni" on each of its 50 lines; the other batches keep their answers.
+    ''' </summary>
+    <Fact>
+    Public Sub RefusedBatchReportsChybaSpojeni()
+        Dim lFirms = Stavmont()
+        lFirms.Insert(60, New XElement("firma", New XAttribute("dic", "CZ2607135I")))
+        Dim lIn = lFirms.Select(Function(f) Line(f.@dic)).ToArray()
+        Dim lExpected = lFirms.Select(Function(f, i) Line(f.@dic) & If(i >= 50 AndAlso i < 100, "Chyba spojeni", Answer(f)))
         Assert.Equal(lExpected, RunAres("VER_DIC", lIn, Encoding.Default))
     End Sub
+
+    ''' <summary>120 payers of the stand-in's data.</summary>
+    Private Shared Function Stavmont() As List(Of XElement)
+        Dim lData = XElement.Load(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..\..\..\..\..\stubs\AresStub\data.xml".Replace("\"c, Path.DirectorySeparatorChar)))
+        Return lData.Descendants("firma").Where(Function(f) f.@nazev.StartsWith("STAVMONT")).Take(120).ToList()
+    End Function
+
+    ''' <summary>The register's answer for a payer of the stand-in's data, on a line without an account.</summary>
+    Private Shared Function Answer(p_Firma As XElement) As String
+        If p_Firma.@nespolehlivy IsNot Nothing Then Return "Ano od " & CDate(p_Firma.@nespolehlivy).ToString
+        Return If(p_Firma.<ucet>.Any(), "Ok", "Zadny zverejneny ucet")
+    End Function
 
     ''' <summary>
     ''' A standard account matches on number and bank, written with its prefix and the number padded
@@ -76,12 +98,12 @@ Public Class VerDicTests
     ''' <summary>VIES's fault code INVALID_INPUT has its text; a failure with another message the generic one.</summary>
     <Fact>
     Public Sub ViesFaultTexts()
+        Dim lSettings = StubSettings()
         Dim lForm As New frmARES
         Dim lVerify = GetType(frmARES).GetMethod("VatVerify", BindingFlags.NonPublic Or BindingFlags.Instance)
         Dim lArgs() As Object = {"D-12345", Nothing, Nothing, Nothing}
         Assert.False(CBool(lVerify.Invoke(lForm, lArgs)))
         Assert.Equal("Chybná kombimace státu a dič", lArgs(2))
-        Dim lSettings = Global.ARES.My.MySettings.Default
         Dim lUrl = lSettings.ARES_VATCheck_checkVatService
         lSettings("ARES_VATCheck_checkVatService") = "http://127.0.0.1:1/checkVatService"
         Try
