@@ -36,7 +36,7 @@ Partial Class frmARES
         Me.tmrStart = New System.Windows.Forms.Timer(Me.components)
         Me.Container = New System.Windows.Forms.SplitContainer()
         Me.Status = New System.Windows.Forms.StatusStrip()
-        Me.tslRorace = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.tslRotace = New System.Windows.Forms.ToolStripStatusLabel()
         Me.tslPopis = New System.Windows.Forms.ToolStripStatusLabel()
         Me.bgwSeznam = New System.ComponentModel.BackgroundWorker()
         Me.bgwDetail = New System.ComponentModel.BackgroundWorker()
@@ -160,21 +160,21 @@ Partial Class frmARES
         '
         'Status
         '
-        Me.Status.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.tslRorace, Me.tslPopis})
+        Me.Status.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.tslRotace, Me.tslPopis})
         Me.Status.Location = New System.Drawing.Point(0, 408)
         Me.Status.Name = "Status"
         Me.Status.Size = New System.Drawing.Size(1052, 25)
         Me.Status.TabIndex = 9
         Me.Status.Text = "StatusStrip1"
         '
-        'tslRorace
+        'tslRotace
         '
-        Me.tslRorace.AutoSize = False
-        Me.tslRorace.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.tslRorace.Image = My.Resources.Resources.rotace
-        Me.tslRorace.Name = "tslRorace"
-        Me.tslRorace.Size = New System.Drawing.Size(20, 20)
-        Me.tslRorace.Visible = False
+        Me.tslRotace.AutoSize = False
+        Me.tslRotace.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.tslRotace.Image = My.Resources.Resources.rotace
+        Me.tslRotace.Name = "tslRotace"
+        Me.tslRotace.Size = New System.Drawing.Size(20, 20)
+        Me.tslRotace.Visible = False
         '
         'tslPopis
         '
@@ -227,7 +227,7 @@ Partial Class frmARES
     Friend WithEvents tmrStart As System.Windows.Forms.Timer
     Friend WithEvents Container As System.Windows.Forms.SplitContainer
     Friend WithEvents Status As System.Windows.Forms.StatusStrip
-    Friend WithEvents tslRorace As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents tslRotace As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents tslPopis As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents bgwSeznam As System.ComponentModel.BackgroundWorker
     Friend WithEvents bgwDetail As System.ComponentModel.BackgroundWorker

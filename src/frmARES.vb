@@ -174,7 +174,7 @@ Public Class frmARES
         lDotaz.Dotaz = lditem
 
         Me.tslPopis.Text = "Načítám detailní údaje o firmě!"
-        Me.tslRorace.Visible = True
+        Me.tslRotace.Visible = True
         Me.FirmyDetail = Nothing
         ' AresZadosti is shared by both workers, so only one lookup may run at a time. The result
         ' is cleared first so a failed call cannot return the previous answer.
@@ -185,9 +185,9 @@ Public Class frmARES
         While Me.bgwDetail.IsBusy
             Application.DoEvents()
         End While
-        Me.tslRorace.Visible = False
+        Me.tslRotace.Visible = False
         lPekneOdpoved = Me.FirmyDetail
-        Me.tslRorace.Visible = False
+        Me.tslRotace.Visible = False
         If lPekneOdpoved Is Nothing Then Throw Me.Chyba
         ' No VBAS gives Nothing, which ParseSubject turns into an empty Result, meaning "not
         ' found".
@@ -215,7 +215,7 @@ Public Class frmARES
         lDotaz.Dotaz = lditem
 
         Me.tslPopis.Text = "Načítám seznam firem!"
-        Me.tslRorace.Visible = True
+        Me.tslRotace.Visible = True
         Me.FirmySeznam = Nothing
         Me.AresZadosti = lDotaz
         Me.bgwSeznam.RunWorkerAsync()
@@ -223,7 +223,7 @@ Public Class frmARES
             Application.DoEvents()
         End While
 
-        Me.tslRorace.Visible = False
+        Me.tslRotace.Visible = False
         Me.tslPopis.Text = "Vyberte firmu ze seznamu!"
 
         If Me.FirmySeznam Is Nothing Then Throw Me.Chyba
