@@ -187,7 +187,6 @@ Public Class frmARES
         End While
         Me.tslRotace.Visible = False
         lPekneOdpoved = Me.FirmyDetail
-        Me.tslRotace.Visible = False
         If lPekneOdpoved Is Nothing Then Throw Me.Chyba
         ' No VBAS gives Nothing, which ParseSubject turns into an empty Result, meaning "not
         ' found".
@@ -287,7 +286,6 @@ Public Class frmARES
                     lSB.AppendLine("")
                 End If
                 Dim lAresInfo(0) As ARES.InformaceOPlatciType
-                Dim llFR_VATOK As Integer
                 If Not .DIC Is Nothing Then
                     Dim my_DIC = New String() {lPekneOdpoved.DIC.Value}
                     Dim llCRP As New ARES.rozhraniCRPDPH
@@ -302,11 +300,11 @@ Public Class frmARES
                             lSB.AppendLine("Ok")
                         End If
 
-                        Dim lGt As ARES.ZverejnenyUcetType
+                        Dim lZverejnenyUcet As ARES.ZverejnenyUcetType
                         If lAresInfo(0).zverejneneUcty IsNot Nothing Then
-                            For Each lGt In lAresInfo(0).zverejneneUcty
-                                If TypeOf lGt.Item Is ARES.StandardniUcetType Then
-                                    Dim lUcet As ARES.StandardniUcetType = CType(lGt.Item, ARES.StandardniUcetType)
+                            For Each lZverejnenyUcet In lAresInfo(0).zverejneneUcty
+                                If TypeOf lZverejnenyUcet.Item Is ARES.StandardniUcetType Then
+                                    Dim lUcet As ARES.StandardniUcetType = CType(lZverejnenyUcet.Item, ARES.StandardniUcetType)
                                     ' Unlike in Check_Dic, the number is not zero-padded here.
                                     lSB.AppendLine(IIf(lUcet.predcisli Is Nothing, "", lUcet.predcisli & "-") + lUcet.cislo + "/" + lUcet.kodBanky)
                                 End If
@@ -315,7 +313,6 @@ Public Class frmARES
                     Else
                         lSB.AppendLine("Error")
                     End If
-                    llFR_VATOK = 1
                 Else
                     lSB.AppendLine("----")
                 End If
@@ -326,7 +323,7 @@ Public Class frmARES
 
     Private Function VerifyIco() As Boolean
         Dim i As Integer, lResult As Integer
-        Dim lAkto As Object, sum As Integer
+        Dim lKontrolni As Object, sum As Integer
 
         If txtICO.Text.Trim.Length <> 8 Then Return False
         If Not IsNumeric(txtICO.Text.Trim) Then Return False
@@ -338,12 +335,12 @@ Public Class frmARES
             sum += Integer.Parse(txtICO.Text.Substring(i, 1)) * (8 - i)
         Next
         lResult = sum Mod 11
-        lAkto = IIf(lResult = 0, "1", IIf(lResult = 1, "0", (11 - lResult).ToString))
-        VerifyIco = (lAkto = txtICO.Text.Substring(7, 1))
+        lKontrolni = IIf(lResult = 0, "1", IIf(lResult = 1, "0", (11 - lResult).ToString))
+        VerifyIco = (lKontrolni = txtICO.Text.Substring(7, 1))
     End Function
 
     Private Sub VerifyDic()
-        Dim ldCac As ARES.rozhraniCRPDPH
+        Dim ldCRP As ARES.rozhraniCRPDPH
         Dim llStatus As ARES.StatusType
         Dim i As Integer, lai As Integer
         Dim lActDicCounter As Integer
@@ -372,10 +369,10 @@ Public Class frmARES
         ' array is empty.
         ReDim g_AresInfo(lActDicCounter)
 
-        ldCac = New ARES.rozhraniCRPDPH
+        ldCRP = New ARES.rozhraniCRPDPH
         'pokud je mene, jak 50, tak to v pohode udelam
         If g_AresInfo.Length < g_MaxDic Then
-            llStatus = ldCac.getStatusNespolehlivyPlatce(g_AresDic, g_AresInfo)
+            llStatus = ldCRP.getStatusNespolehlivyPlatce(g_AresDic, g_AresInfo)
             ' As in ParseSubject only status code 0 is read. Otherwise, or where the answer is short,
             ' the slots stay empty and their lines report "Chyba spojeni".
             If llStatus.statusCode <> 0 Then g_AresInfo = Nothing
@@ -394,7 +391,7 @@ Public Class frmARES
                 ' shrinks both arrays to one element. The final partial batch therefore holds only
                 ' the remainder.
                 If lia = g_MaxDic - 1 Then
-                    llStatus = ldCac.getStatusNespolehlivyPlatce(lMiniBatch, lMiniAres)
+                    llStatus = ldCRP.getStatusNespolehlivyPlatce(lMiniBatch, lMiniAres)
                     If llStatus.statusCode <> 0 Then lMiniAres = Nothing
                     ReDim Preserve lMiniAres(g_MaxDic - 1)
                     For lai = 0 To g_MaxDic - 1
@@ -406,7 +403,7 @@ Public Class frmARES
                 End If
             Next
             If lia <> -1 Then
-                llStatus = ldCac.getStatusNespolehlivyPlatce(lMiniBatch, lMiniAres)
+                llStatus = ldCRP.getStatusNespolehlivyPlatce(lMiniBatch, lMiniAres)
                 If llStatus.statusCode <> 0 Then lMiniAres = Nothing
                 ReDim Preserve lMiniAres(lia)
                 For lai = 0 To lia
@@ -472,34 +469,34 @@ Public Class frmARES
                     If lAres.zverejneneUcty Is Nothing Then
                         Return "Zadny zverejneny ucet"
                     Else
-                        Dim lGt As ARES.ZverejnenyUcetType
-                        For Each lGt In lAres.zverejneneUcty
-                            If TypeOf lGt.Item Is ARES.StandardniUcetType Then
-                                Dim lUcet_1 As ARES.StandardniUcetType = CType(lGt.Item, ARES.StandardniUcetType)
-                                Dim lU1 As String
+                        Dim lZverejnenyUcet As ARES.ZverejnenyUcetType
+                        For Each lZverejnenyUcet In lAres.zverejneneUcty
+                            If TypeOf lZverejnenyUcet.Item Is ARES.StandardniUcetType Then
+                                Dim lUcet_1 As ARES.StandardniUcetType = CType(lZverejnenyUcet.Item, ARES.StandardniUcetType)
+                                Dim lCisloUctu As String
                                 If lUcet_1.predcisli Is Nothing Then
-                                    lU1 = lUcet_1.cislo
+                                    lCisloUctu = lUcet_1.cislo
                                 Else
                                     ' The input account must be written the same way to match.
                                     ' With a prefix the number is zero-padded to 10 digits, so
                                     ' prefix 19 and number 123457 give "19-0000123457". Without a
                                     ' prefix the number is used as is.
-                                    lU1 = lUcet_1.predcisli & "-" & lUcet_1.cislo.PadLeft(10, "0"c)
+                                    lCisloUctu = lUcet_1.predcisli & "-" & lUcet_1.cislo.PadLeft(10, "0"c)
                                 End If
                                 ' Standard accounts must match both number and bank code;
                                 ' nonstandard ones below match on the number alone.
-                                If lU1 = lUcet And lUcet_1.kodBanky = lBanka Then
-                                    If lGt.datumZverejneniUkonceniSpecified Then
-                                        Return "Ucet neplatny od " & lGt.datumZverejneniUkonceni.ToString
+                                If lCisloUctu = lUcet And lUcet_1.kodBanky = lBanka Then
+                                    If lZverejnenyUcet.datumZverejneniUkonceniSpecified Then
+                                        Return "Ucet neplatny od " & lZverejnenyUcet.datumZverejneniUkonceni.ToString
                                     Else
                                         Return "Ok"
                                     End If
                                 End If
                             Else
-                                Dim lUcet_1 As ARES.NestandardniUcetType = CType(lGt.Item, ARES.NestandardniUcetType)
+                                Dim lUcet_1 As ARES.NestandardniUcetType = CType(lZverejnenyUcet.Item, ARES.NestandardniUcetType)
                                 If lUcet_1.cislo = lUcet Then
-                                    If lGt.datumZverejneniUkonceniSpecified Then
-                                        Return "Ucet neplatny od " & lGt.datumZverejneniUkonceni.ToString
+                                    If lZverejnenyUcet.datumZverejneniUkonceniSpecified Then
+                                        Return "Ucet neplatny od " & lZverejnenyUcet.datumZverejneniUkonceni.ToString
                                     Else
                                         Return "Ok"
                                     End If
@@ -521,7 +518,7 @@ Public Class frmARES
 
     'Overeni DIC ze systemu VAT TAXATION SERVIS EU
     Private Function VatVerify(ByVal p_DIC As String, ByRef p_Date As Date, ByRef p_Code As String, ByRef p_Address As String) As Boolean
-        Dim ls_test As New checkVatService
+        Dim lVies As New checkVatService
         Dim li_Pocitadlo As Integer
         Dim lsStat As String
         Dim lsDIC As String
@@ -540,7 +537,7 @@ Public Class frmARES
 
         Do
             Try
-                p_Date = ls_test.checkVat(lsStat, lsDIC, llOK, lsJmeno, lsAdresa)
+                p_Date = lVies.checkVat(lsStat, lsDIC, llOK, lsJmeno, lsAdresa)
                 ' A number that VIES answers as not valid is reported as the register's "Nenalezen".
                 If Not llOK Then p_Code = "Nenalezen"
                 Exit Do
